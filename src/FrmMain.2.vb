@@ -2,7 +2,92 @@ Imports System.IO
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Starting = True
+        ' The program's argument names the settings set, so a second instance keeps its own.
+        If PassedCommand = "" Then
+            SettingsSet = "Default"
+        Else
+            SettingsSet = PassedCommand
+        End If
+        Me.Height = GetSetting("Activity Indicator", SettingsSet, "Height", Me.Height)
+        Me.Width = GetSetting("Activity Indicator", SettingsSet, "Width", Me.Width)
+        Me.Top = GetSetting("Activity Indicator", SettingsSet, "Top", Me.Top)
+        Me.Left = GetSetting("Activity Indicator", SettingsSet, "Left", Me.Left)
+        ActivePanel = GetSetting("Activity Indicator", SettingsSet, "ActivePanel", 1)
+        CheckBox1.Checked = GetSetting("Activity Indicator", SettingsSet, "Intray", CheckBox1.Checked)
+        HScrollBar1.Value = GetSetting("Activity Indicator", SettingsSet, "Response", HScrollBar1.Value)
+        Timer1.Interval = HScrollBar1.Value
+        CheckChanged.Checked = GetSetting("Activity Indicator", SettingsSet, "CheckChanged", CheckChanged.Checked)
+        CheckDeleted.Checked = GetSetting("Activity Indicator", SettingsSet, "CheckDeleted", CheckDeleted.Checked)
+        CheckTime.Checked = GetSetting("Activity Indicator", SettingsSet, "CheckTime", CheckTime.Checked)
+        CheckOmit.Checked = GetSetting("Activity Indicator", SettingsSet, "CheckOmit", CheckOmit.Checked)
+        TextOmit.Text = GetSetting("Activity Indicator", SettingsSet, "TextOmit", TextOmit.Text)
+        CheckRemovable.Checked = GetSetting("Activity Indicator", SettingsSet, "CheckRemovable", CheckRemovable.Checked)
+        CheckSplash.Checked = GetSetting("Activity Indicator", "General", "CheckSplash", CheckSplash.Checked)
+        CheckEnableLog.Checked = GetSetting("Activity Indicator", SettingsSet, "CheckEnableLog", CheckEnableLog.Checked)
+        LastExtremeState = (GetSetting("Activity Indicator", "Smartie", "LogExtreme", 0) = 1)
+        CheckBox2.Checked = GetSetting("Activity Indicator", SettingsSet, "InteractWithSmartie", CheckBox2.Checked)
+        CheckLimitLog.Checked = GetSetting("Activity Indicator", SettingsSet, "LogLimit", CheckLimitLog.Checked)
+        CheckAutoSave.Checked = GetSetting("Activity Indicator", SettingsSet, "AutoSave", CheckAutoSave.Checked)
+        UpDn1.Value = GetSetting("Activity Indicator", SettingsSet, "TransactionsLimit", UpDn1.Value)
+        TransactionsLimit = UpDn1.Value
+        TextSave.Text = GetSetting("Activity Indicator", SettingsSet, "Textsave", TextSave.Text)
+        IconIndex = GetSetting("Activity Indicator", SettingsSet, "IconIndex", 0)
+        FrmIcons.ApplyIconSet(IconIndex)
+        WhichKey = GetSetting("Activity Indicator", SettingsSet, "WhichKey", "")
+        RadioButton1.Checked = (WhichKey = "caps")
+        RadioButton2.Checked = (WhichKey = "num")
+        RadioButton3.Checked = (WhichKey = "scroll")
+        CheckKeyboard.Checked = GetSetting("Activity Indicator", SettingsSet, "InteractKeyboard", False)
+        MaxHoldTime = GetSetting("Activity Indicator", SettingsSet, "Maxholdtime", 60)
+        CheckOntop.Checked = GetSetting("Activity Indicator", SettingsSet, "StayOnTop", CheckOntop.Checked)
+        CheckSaveOnExit.Checked = GetSetting("Activity Indicator", SettingsSet, "CheckSaveOnExit", CheckSaveOnExit.Checked)
+        TextInc.Text = GetSetting("Activity Indicator", SettingsSet, "TextInc", TextInc.Text)
+        CheckInc.Checked = GetSetting("Activity Indicator", SettingsSet, "CheckInc", CheckInc.Checked)
+        CheckBox4.Checked = GetSetting("Activity Indicator", SettingsSet, "ShowExtraForm", False)
+        CheckBox5.Checked = GetSetting("Activity Indicator", SettingsSet, "BlinkMyIcon", False)
+        CheckBox6.Checked = GetSetting("Activity Indicator", SettingsSet, "StartWithWinows", CheckBox6.Checked)
+        CheckWrap.Checked = GetSetting("Activity Indicator", SettingsSet, "TextWrap", CheckWrap.Checked)
+        TargetIP = GetSetting("Activity Indicator", SettingsSet, "TargetIP", "")
+        TargetPort = GetSetting("Activity Indicator", SettingsSet, "TargetPort", "")
+        TargetOutput = GetSetting("Activity Indicator", SettingsSet, "TargetOutput", 0)
+        CheckBox7.Checked = GetSetting("Activity Indicator", SettingsSet, "LANBroadcast", CheckBox7.Checked)
+        CheckBox8.Checked = GetSetting("Activity Indicator", SettingsSet, "MakeSound", CheckBox8.Checked)
+        Dim x As Integer = GetSetting("Activity Indicator", SettingsSet, "SoundType", 0)
+        RadioButton4.Checked = (x = 1)
+        RadioButton5.Checked = (x = 2)
+        RadioButton6.Checked = (x = 3)
+        DoNotSaveThis = True
+        ChkShowActivity.Checked = GetSetting("Activity Indicator", SettingsSet, "ShowActityWindow", False)
+        DoNotSaveThis = False
+
+        GetDrives()
+        TextBox1.Text = GetSetting("Activity Indicator", SettingsSet, "Drive", "")
+        If TextBox1.Text = "" And ComboBox1.Items.Count > 0 Then TextBox1.Text = ComboBox1.Items(0)
+        ActivateTheRightPanel()
+        EnableDisableLogComponents()
+        JustGetKeys()
+        Timer2.Enabled = True
+        TmrBrowse.Enabled = True
+        TmrDelay.Enabled = True
+        If Donated = 0 Then TmrDonation.Enabled = True
+
+        If My.Settings.FirstRun Then
+            NewInstallation.Show()
+            My.Settings.FirstRun = False
+            My.Settings.Save()
+        End If
+        NotifyIcon1.Visible = True
+        ' Start in tray: only the tray icon is left until the window is shown again from it.
+        If CheckBox1.Checked Then
+            WindowState = FormWindowState.Minimized
+            ShowInTaskbar = False
+        End If
+        Starting = False
+    End Sub
+
+    Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If FrmIcons.Visible Then FrmIcons.Close()
         Me.Hide()
         ' Unless MyExit set inExit, closing only hides the form to the tray. e.Cancel keeps it
@@ -155,6 +240,8 @@ Partial Public Class FrmMain
 
     '------------------------------------- LOG REPORTING
 
+    Private Delegate Sub AppendTextBoxDelegate(ByVal TB As RichTextBox, ByVal txt As String)
+
     Private Sub AppendTextBox(ByVal TB As RichTextBox, ByVal txt As String)
         ' The Task.Run callers reach here from pool threads. Invoke re-enters this method on the
         ' UI thread with the same arguments, which then takes the Else branch.
@@ -170,6 +257,98 @@ Partial Public Class FrmMain
             End Try
         End If
     End Sub 'AppendTextBox
+
+    ''' <summary>
+    ''' Each watcher event: the Smartie line value, then the log through ActWithLogEnabled.
+    ''' </summary>
+    Private Sub LogChange(ByVal s As String)
+        If CheckBox2.Checked And LogExtreme = 1 Then SaveSetting("Activity Indicator", "Smartie", "Detailed", s)
+        If CheckEnableLog.Checked Then ActWithLogEnabled(s)
+    End Sub
+
+    Private Sub InsertInLog(ByVal s As String)
+        If CheckTime.Checked Then s = Now & "   " & s
+        AppendTextBox(logRTextBox, s & vbNewLine)
+        ' The activity panel is a default instance, so it is reached on the UI thread.
+        Module1.Invoke(Me, Sub()
+                               If ChkShowActivity.Checked Then AppendTextBox(FrmLatestLines.RichTextBox1, s & vbNewLine)
+                           End Sub)
+    End Sub
+
+    Private Sub InsertInTimer(ByVal s As String)
+        If CheckTime.Checked Then s = Now & "   " & s
+        AppendTextBox(HoldRTextBox, s & vbNewLine)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the log pane to the logs folder under the name that TextSave chooses.
+    ''' </summary>
+    Public Sub SaveLog(ByVal mode As String)
+        Dim name As String
+        Select Case LCase(Trim(TextSave.Text))
+            Case "default"
+                name = "default"
+            Case "time"
+                name = Format(Now, "HH-mm-ss")
+            Case "datetime"
+                name = Format(Now, "yyyy-MM-dd_HH-mm-ss")
+            Case "drive"
+                name = Replace(Replace(Replace(Seldrive, ":", ""), "\", "_"), "/", "_")
+            Case Else
+                name = Trim(TextSave.Text)
+        End Select
+        Directory.CreateDirectory(Application.StartupPath & "\logs\")
+        If SaveTextToFile(logRTextBox.Text, Application.StartupPath & "\logs\" & name & ".log") Then
+            LastSavedLOG = Application.StartupPath & "\logs\" & name & ".log"
+            StatLblSave.Text = "log saved as " & name & ".log"
+        Else
+            StatLblSave.Text = "log not saved"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' While dirty, shows the active image and runs the chosen interactions; otherwise the
+    ''' inactive image. Timer1's tick ends the blink.
+    ''' </summary>
+    Public Sub IconActive()
+        Dim img As Image = PicInactive.Image
+        If dirty Then img = PicActive.Image
+        NotifyIcon1.Icon = Icon.FromHandle(CType(img, Bitmap).GetHicon())
+        PicPreviewIcon.Image = img
+        If ShowExtraForm Then FrmInd.PictureBox1.Image = img
+        If BlinkMyIcon Then Me.Icon = NotifyIcon1.Icon
+        If dirty = False Then Exit Sub
+        If CheckBox2.Checked Then SaveSetting("Activity Indicator", "Smartie", "Activity", 1)
+        If InteractKeyboard Then KeyboardAction()
+        If CheckBox7.Checked Then UDPSend("ON" & IIf(TargetOutput > 0, TargetOutput, ""))
+        If CheckBox8.Checked Then
+            If RadioButton4.Checked Then Media.SystemSounds.Beep.Play()
+            If RadioButton5.Checked Then Media.SystemSounds.Asterisk.Play()
+            If RadioButton6.Checked Then Media.SystemSounds.Exclamation.Play()
+        End If
+        Timer1.Enabled = False
+        Timer1.Interval = HScrollBar1.Value
+        Timer1.Enabled = True
+    End Sub
+
+    Public Sub IconInactive()
+        dirty = False
+        IconActive()
+        If CheckBox7.Checked Then UDPSend("OFF" & IIf(TargetOutput > 0, TargetOutput, ""))
+    End Sub
+
+    ''' <summary>
+    ''' Sends the text as one ASCII datagram to the WiFi HDD LED; a failure is ignored.
+    ''' </summary>
+    Public Sub UDPSend(ByVal txt As String)
+        Try
+            If publisher Is Nothing Then publisher = New System.Net.Sockets.UdpClient
+            Dim data As Byte() = System.Text.Encoding.ASCII.GetBytes(txt)
+            publisher.Send(data, data.Length, TargetIP, TargetPort)
+            STlblUDP.Text = "WiFi LED: " & txt
+        Catch ex As Exception
+        End Try
+    End Sub
     ''' <summary>
     ''' A key-down followed by a key-up toggles the lock, so each call flips its light. Any WhichKey
     ''' other than "caps" or "num" uses Scroll Lock.
@@ -389,6 +568,53 @@ Partial Public Class FrmMain
         Catch ex As Exception
         End Try
     End Sub
+    Public Function ListAllDrives() As String()
+        Return Directory.GetLogicalDrives()
+    End Function
+
+    Public Function GetTotalSpace(ByVal Drive As String) As Integer
+        Dim FreeToCaller, Total, Free As Long
+        GetDiskFreeSpaceEx(Drive, FreeToCaller, Total, Free)
+        Return Total \ 1073741824   ' GB
+    End Function
+
+    Public Function GetFreeSpace(ByVal Drive As String) As Integer
+        Dim FreeToCaller, Total, Free As Long
+        GetDiskFreeSpaceEx(Drive, FreeToCaller, Total, Free)
+        Return Free \ 1073741824   ' GB
+    End Function
+
+    ''' <summary>
+    ''' Setting the folder to watch sets the watch, so DriveError tells at once whether it took.
+    ''' </summary>
+    Public Property Path() As String
+        Get
+            Return MyPath
+        End Get
+        Set(ByVal value As String)
+            MyPath = value
+            FSInit()
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Watches Path and its subfolders; an empty Path stops watching without an error.
+    ''' </summary>
+    Private Sub FSInit()
+        Try
+            HotSpotFileSystemWatcher.EnableRaisingEvents = False
+            DriveError = False
+            If MyPath = "" Then Exit Sub
+            HotSpotFileSystemWatcher.Path = MyPath
+            HotSpotFileSystemWatcher.IncludeSubdirectories = True
+            HotSpotFileSystemWatcher.NotifyFilter = NotifyFilters.FileName Or NotifyFilters.DirectoryName Or NotifyFilters.LastWrite
+            HotSpotFileSystemWatcher.EnableRaisingEvents = True
+            CalcSpace()
+        Catch ex As Exception
+            DriveError = True
+        End Try
+    End Sub
+
     Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         ' keeps saveTextToFile working!
         If CheckHold.Checked Then

@@ -5,15 +5,6 @@ Imports Microsoft.Win32
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
-    Private Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As Integer)
-    ''' <summary>
-    ''' The low-order bit of the result is the key's toggle state, and the high-order bit is set
-    ''' while the key is held down.
-    ''' </summary>
-    Public Declare Function GetKeyState Lib "user32" (ByVal ByValnVirtKey As Int32) As Int32
-
-    Private Const WM_VSCROLL As Integer = &H115
-
     ''' <summary>
     ''' Restores Caps, Num and Scroll Lock to the states captured by JustGetKeys, toggling each key
     ''' whose GetKeyState value differs from that earlier reading. Call JustGetKeys first, or every
@@ -54,10 +45,6 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Public Declare Auto Function SendMessage Lib "user32.dll" Alias _
-     "SendMessage" (ByVal hwnd As IntPtr, ByVal wMsg As Integer, _
-    ByVal wParam As Integer, ByVal lParam As Integer) As Integer
-
     Private Sub LinkLabel4_LinkClicked(ByVal sender As Object, _
 ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
 
@@ -71,6 +58,31 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
         End Try
 
     End Sub
+    Private Sub LinkLabel3_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
+        Try
+            Start(LastSavedLOG)
+        Catch : End Try
+    End Sub
+
+    Private Sub CheckKeyboard_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckKeyboard.CheckedChanged
+        InteractKeyboard = CheckKeyboard.Checked
+        ' The key states are taken when the lights are taken over, and given back when released.
+        If InteractKeyboard Then
+            JustGetKeys()
+        Else
+            GetKeysExit()
+        End If
+        RadioButton1.Enabled = InteractKeyboard
+        RadioButton2.Enabled = InteractKeyboard
+        RadioButton3.Enabled = InteractKeyboard
+    End Sub
+
+    Private Sub RadioButton1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged, RadioButton3.CheckedChanged
+        If RadioButton1.Checked Then WhichKey = "caps"
+        If RadioButton2.Checked Then WhichKey = "num"
+        If RadioButton3.Checked Then WhichKey = "scroll"
+    End Sub
+
     Private Sub CheckRemovable_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckRemovable.CheckedChanged
         GetDrives()
     End Sub
@@ -166,6 +178,10 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
             TopMost = False
             StayOnTopToolStripMenuItem.Checked = False
         End If
+    End Sub
+
+    Private Sub UpDn1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpDn1.ValueChanged
+        TransactionsLimit = UpDn1.Value
     End Sub
 
     Private Sub CheckLimitLog_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckLimitLog.CheckedChanged
@@ -383,16 +399,8 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
 
         End If
 
+        ' The relative path resolves against the current directory, not StartupPath.
         If System.IO.File.Exists("Interop.IWshRuntimeLibrary.dll") Then
-            CreateShortcutToDesktopToolStripMenuItem.Visible = True
-        Else
-            CreateShortcutToDesktopToolStripMenuItem.Visible = False
-        End If
-
-        ' This second check overrides the first, so the menu item's visibility ends up following
-        ' Interop.Scripting.dll alone. Both relative paths resolve against the current directory,
-        ' not StartupPath.
-        If System.IO.File.Exists("Interop.Scripting.dll") Then
             CreateShortcutToDesktopToolStripMenuItem.Visible = True
         Else
             CreateShortcutToDesktopToolStripMenuItem.Visible = False
@@ -541,6 +549,20 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
 
     Private Sub Panel4_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel4.DoubleClick
         MsgBox(Me.Size.ToString)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the panel of ActivePanel at the first panel's place (3 with the log filters) and
+    ''' hides the others.
+    ''' </summary>
+    Public Sub ActivateTheRightPanel()
+        PanGen2.Bounds = PanGen1.Bounds
+        PanGen3.Bounds = PanGen1.Bounds
+        PanGen1.Visible = (ActivePanel = 1)
+        PanGen2.Visible = (ActivePanel = 2)
+        PanGen3.Visible = (ActivePanel = 3)
+        GroupBox5.Visible = PanGen3.Visible
+        ResetPanelColors()
     End Sub
 
     Public Sub ResetPanelColors()

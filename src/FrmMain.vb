@@ -146,4 +146,16 @@ Partial Public Class FrmMain
     ''' bytes.
     ''' </summary>
     Private Declare Function GetDiskFreeSpaceEx Lib "kernel32" Alias "GetDiskFreeSpaceExA" (ByVal lpDirectoryName As String, ByRef lpFreeBytesAvailableToCaller As Long, ByRef lpTotalNumberOfBytes As Long, ByRef lpTotalNumberOfFreeBytes As Long) As Long
+
+    Const VK_CAPS_LOCK As Integer = &H14
+    Const VK_NUM_LOCK As Integer = &H90
+    Const VK_SCRL_LOCK As Integer = &H91
+    Const KEYEVENTF_EXTENDEDKEY As Integer = &H1
+    Const KEYEVENTF_KEYDOWN As Integer = &H0
+    Const KEYEVENTF_KEYUP As Integer = &H2
+    Const DRIVE_REMOVABLE As Integer = 2
+    Const DRIVE_FIXED As Integer = 3
+    Const DRIVE_REMOTE As Integer = 4
+    Const DRIVE_CDROM As Integer = 5
+    Const DRIVE_RAMDISK As Integer = 6
 End Class

@@ -22,7 +22,8 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateSplashScreen()
-            Me.SplashScreen = Global.ActivityIndicator.SplashScreen1
+            ' The "Show splash screen" choice is shared by all settings sets.
+            If CBool(GetSetting("Activity Indicator", "General", "CheckSplash", "False")) Then Me.SplashScreen = Global.ActivityIndicator.SplashScreen1
         End Sub
     End Class
 End Namespace

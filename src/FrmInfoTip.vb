@@ -1,0 +1,21 @@
+''' <summary>
+''' Tip shown beside the extra indicator (FrmInd) when it opens; FrmInd closes it with itself.
+''' </summary>
+Public Class FrmInfoTip
+
+    Private Sub FrmInfoTip_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Left of the indicator, at its height; to its right when there is no room on the left.
+        Me.Top = FrmInd.Top
+        Me.Left = FrmInd.Left - Me.Width
+        If Me.Left < 0 Then Me.Left = FrmInd.Left + FrmInd.Width
+    End Sub
+
+    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
+        SaveSetting("Activity Indicator", SettingsSet, "ShowInfoTip", Not CheckBox1.Checked)
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+
+End Class
