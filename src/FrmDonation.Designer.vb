@@ -51,9 +51,9 @@ Partial Class FrmDonation
         '
         'LinkLabel1
         '
-        Me.LinkLabel1.ActiveLinkColor = System.Drawing.Color.LightBlue
+        Me.LinkLabel1.ActiveLinkColor = System.Drawing.Color.RoyalBlue
         Me.LinkLabel1.AutoSize = True
-        Me.LinkLabel1.LinkColor = System.Drawing.Color.White
+        Me.LinkLabel1.LinkColor = System.Drawing.Color.LightBlue
         Me.LinkLabel1.Location = New System.Drawing.Point(88, 72)
         Me.LinkLabel1.Name = "LinkLabel1"
         Me.LinkLabel1.Size = New System.Drawing.Size(170, 13)

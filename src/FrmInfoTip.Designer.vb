@@ -30,9 +30,9 @@ Partial Class FrmInfoTip
         'Label1
         '
         Me.Label1.ForeColor = System.Drawing.Color.WhiteSmoke
-        Me.Label1.Location = New System.Drawing.Point(6, 6)
+        Me.Label1.Location = New System.Drawing.Point(6, 4)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(170, 44)
+        Me.Label1.Size = New System.Drawing.Size(172, 40)
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "Click the indicator, then use the arrow keys to move it. Right-click it for its options."
         '
@@ -40,7 +40,7 @@ Partial Class FrmInfoTip
         '
         Me.CheckBox1.AutoSize = True
         Me.CheckBox1.ForeColor = System.Drawing.Color.WhiteSmoke
-        Me.CheckBox1.Location = New System.Drawing.Point(8, 54)
+        Me.CheckBox1.Location = New System.Drawing.Point(8, 44)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(109, 17)
         Me.CheckBox1.TabIndex = 1
@@ -51,7 +51,7 @@ Partial Class FrmInfoTip
         '
         Me.Button1.BackColor = System.Drawing.SystemColors.Control
         Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.Location = New System.Drawing.Point(182, 12)
+        Me.Button1.Location = New System.Drawing.Point(184, 6)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(52, 52)
         Me.Button1.TabIndex = 2
@@ -63,7 +63,7 @@ Partial Class FrmInfoTip
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.DimGray
-        Me.ClientSize = New System.Drawing.Size(242, 78)
+        Me.ClientSize = New System.Drawing.Size(242, 64)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.Label1)

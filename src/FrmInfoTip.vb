@@ -4,10 +4,14 @@
 Public Class FrmInfoTip
 
     Private Sub FrmInfoTip_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Left of the indicator, at its height; to its right when there is no room on the left.
+        ' Left of the indicator at its height, kept inside the working area: to its right when
+        ' there is no room on the left, and raised when it would pass the bottom.
         Me.Top = FrmInd.Top
         Me.Left = FrmInd.Left - Me.Width
         If Me.Left < 0 Then Me.Left = FrmInd.Left + FrmInd.Width
+        If Me.Top + Me.Height > My.Computer.Screen.WorkingArea.Height Then
+            Me.Top = My.Computer.Screen.WorkingArea.Height - Me.Height
+        End If
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged

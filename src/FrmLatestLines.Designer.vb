@@ -105,14 +105,14 @@ Partial Class FrmLatestLines
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Gray
-        Me.ClientSize = New System.Drawing.Size(440, 254)
-        Me.ControlBox = False
+        Me.ClientSize = New System.Drawing.Size(440, 274)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.LblUsage)
         Me.Controls.Add(Me.LblUsed)
         Me.Controls.Add(Me.LblFree)
         Me.Controls.Add(Me.LblTotal)
         Me.Controls.Add(Me.RichTextBox1)
+        Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "FrmLatestLines"
         Me.ShowInTaskbar = False
