@@ -79,16 +79,16 @@ Partial Public Class FrmMain
             My.Settings.Save()
         End If
         NotifyIcon1.Visible = True
-        ' Start in tray: only the tray icon is left until the window is shown again from it.
-        If CheckBox1.Checked Then
-            WindowState = FormWindowState.Minimized
-            ShowInTaskbar = False
-        End If
+        ' Start in tray: once shown, the window goes to the tray as the Tray button sends it.
+        If CheckBox1.Checked Then BeginInvoke(New MethodInvoker(AddressOf Close))
         Starting = False
     End Sub
 
     Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If FrmIcons.Visible Then FrmIcons.Close()
+        ' Under Mono a hidden window whose taskbar entry changes is shown again, so the tray path
+        ' drops the entry before hiding.
+        If inExit = False Then ShowInTaskbar = False
         Me.Hide()
         ' Unless MyExit set inExit, closing only hides the form to the tray. e.Cancel keeps it
         ' alive.
