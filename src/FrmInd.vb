@@ -83,9 +83,7 @@ Public Class FrmInd
             OnTopToolStripMenuItem.Checked = False
         End If
 
-        ' Registry value names are case-insensitive, so "Iconsize" here reads the value saved as
-        ' "IconSize".
-        IconSize = (GetSetting("Activity Indicator", SettingsSet, "Iconsize", 16))
+        IconSize = (GetSetting("Activity Indicator", SettingsSet, "IconSize", 16))
         Theme = (GetSetting("Activity Indicator", SettingsSet, "Theme", 0))
         ShowDriveLetter = (GetSetting("Activity Indicator", SettingsSet, "ShowDriveLetter", True))
         ShowDriveName = (GetSetting("Activity Indicator", SettingsSet, "ShowDriveName", True))

@@ -79,9 +79,12 @@ Partial Public Class FrmMain
             My.Settings.Save()
         End If
         NotifyIcon1.Visible = True
-        ' Start in tray: once shown, the window goes to the tray as the Tray button sends it.
-        If CheckBox1.Checked Then BeginInvoke(New MethodInvoker(AddressOf Close))
         Starting = False
+    End Sub
+
+    Private Sub FrmMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' Start in tray: once shown, the window goes to the tray as the Tray button sends it.
+        If CheckBox1.Checked Then Close()
     End Sub
 
     Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing

@@ -242,6 +242,7 @@ Public Class JobTests
                   Assert.Equal(Color.Yellow, ind.PictureBox1.BackColor)
                   Assert.Equal(Color.Blue, ind.Label1.ForeColor)
                   Assert.True(ind.YellowToolStripMenuItem.Checked)
+                  Assert.Equal(New Size(24, 24), ind.PictureBox1.Size)
                   Assert.False(ind.BlueToolStripMenuItem.Checked)
                   Assert.False(ind.Label2.Visible)
                   Assert.True(ind.Label1.Visible)
@@ -478,6 +479,9 @@ Public Class JobTests
                   Dim m = F.FrmMain
                   Assert.True(Pump(Function() Not m.Visible AndAlso Not m.ShowInTaskbar))
                   Assert.True(m.NotifyIcon1.Visible)
+                  Hit(m, "PropertiesToolStripMenuItem_Click")
+                  Wait(500)
+                  Assert.True(m.Visible)
                   Start("tray")
                   m = F.FrmMain
                   Assert.True(m.Visible)
