@@ -89,9 +89,6 @@ Partial Public Class FrmMain
 
     Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If FrmIcons.Visible Then FrmIcons.Close()
-        ' Under Mono a hidden window whose taskbar entry changes is shown again, so the tray path
-        ' drops the entry before hiding.
-        If inExit = False Then ShowInTaskbar = False
         Me.Hide()
         ' Unless MyExit set inExit, closing only hides the form to the tray. e.Cancel keeps it
         ' alive.
@@ -100,7 +97,7 @@ Partial Public Class FrmMain
             FrmIcons.Close()
             FrmAbout.Close()
             Me.Visible = False
-            ShowInTaskbar = False
+            If HasTaskbar Then ShowInTaskbar = False
         Else
             ' Hiding before Dispose takes the tray icon away at once.
             NotifyIcon1.Visible = False
@@ -460,7 +457,7 @@ Partial Public Class FrmMain
     Private Sub PropertiesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PropertiesToolStripMenuItem.Click
         Me.Visible = True
         WindowState = FormWindowState.Normal
-        ShowInTaskbar = True
+        If HasTaskbar Then ShowInTaskbar = True
         ' Reapplies the stay-on-top choice once the form is visible again.
         CheckOntop_CheckedChanged(sender, e)
     End Sub
@@ -472,7 +469,7 @@ Partial Public Class FrmMain
     Private Sub NotifyIcon1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
         Me.Visible = True
         WindowState = FormWindowState.Normal
-        ShowInTaskbar = True
+        If HasTaskbar Then ShowInTaskbar = True
         Show()
         Activate()
         CheckOntop_CheckedChanged(sender, e)

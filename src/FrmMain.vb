@@ -50,6 +50,11 @@ Partial Public Class FrmMain
     Dim ShowExtraForm As Boolean
     Dim BlinkMyIcon As Boolean
     Dim ThreeLines As Boolean
+    ''' <summary>
+    ''' Under Mono there is no taskbar entry to drop, and setting ShowInTaskbar re-creates the
+    ''' window (Load runs again, the child windows are lost), so the tray paths leave it alone.
+    ''' </summary>
+    Shared ReadOnly HasTaskbar As Boolean = Type.GetType("Mono.Runtime") Is Nothing
 
     ''' <summary>
     ''' Designer-created components that need disposal are added to this container, so the form's
