@@ -369,7 +369,7 @@ Partial Public Class FrmMain
 
     Public Sub ActWithLogEnabled(s As String)
         Dim tempOmit As Object = 0
-        Dim tempInc As Object = 0
+        Dim tempInc As Object = -1
         ' The text counts as a list only when a semicolon appears after the first character.
         ' Otherwise the whole text is searched as one pattern.
         If LCase(TextOmit.Text).IndexOf(";") > 0 Then
@@ -378,11 +378,11 @@ Partial Public Class FrmMain
             Dim i, upper As Integer
             upper = UBound(tmp)
             For i = 0 To upper
-                ' Each pattern adds its IndexOf, which is -1 when absent, so the sum is what gets
-                ' tested. Example: patterns "tmp;log" on "Change: C:\tmp\x.log" give 11 + 17 = 28,
-                ' so the line is omitted. Two misses give -2. An empty pattern, such as after a
+                ' Each pattern found adds its IndexOf and a missing one adds 0, so the sum is above
+                ' 0 when any pattern is found. Example: patterns "tmp;log" on "Change: C:\tmp\x.log"
+                ' give 11 + 17 = 28, so the line is omitted. An empty pattern, such as after a
                 ' trailing semicolon, adds 0.
-                tempOmit += LCase(s).IndexOf(LCase(tmp(i)))
+                tempOmit += Math.Max(0, LCase(s).IndexOf(LCase(tmp(i))))
             Next
         Else
             tempOmit = (LCase(s).IndexOf(LCase(TextOmit.Text)))
@@ -393,7 +393,8 @@ Partial Public Class FrmMain
             Dim i, upper As Integer
             upper = UBound(tmp)
             For i = 0 To upper
-                tempInc += LCase(s).IndexOf(LCase(tmp(i)))
+                ' From -1, a found pattern brings the sum to 0 or more.
+                tempInc += Math.Max(0, LCase(s).IndexOf(LCase(tmp(i))))
             Next
         Else
             tempInc = (LCase(s).IndexOf(LCase(TextInc.Text)))
@@ -420,7 +421,7 @@ Partial Public Class FrmMain
                     ' here, so held lines never count toward the limit or the save button.
                     Task.Run(Sub() InsertInTimer(s))
                 Else
-                    Task.Run(Sub() InsertInLog(s))
+                    InsertInLog(s)
                     LinesLogged += 1
                     Try
                         ' 7 is SB_BOTTOM, which scrolls the log view to its end.
@@ -428,14 +429,13 @@ Partial Public Class FrmMain
                     Catch ex As Exception
                     End Try
                 End If
-                ' The limit applies whenever CheckLimitLog is enabled, and
-                ' EnableDisableLogComponents ties that to CheckEnableLog. Auto-save writes the log
-                ' before Reset. Without auto-save, Reset discards it.
+                ' The limit applies only while CheckLimitLog is checked. Auto-save writes the log,
+                ' this line included, before Reset. Without auto-save, Reset discards it.
                 If LinesLogged >= TransactionsLimit Then
-                    If CheckAutoSave.Checked And CheckLimitLog.Enabled Then
+                    If CheckAutoSave.Checked And CheckLimitLog.Checked Then
                         SaveLog("normal")
                         Reset()
-                    ElseIf CheckAutoSave.Checked = False And CheckLimitLog.Enabled = True Then
+                    ElseIf CheckAutoSave.Checked = False And CheckLimitLog.Checked = True Then
                         Reset()
                     End If
                 End If
@@ -668,11 +668,10 @@ Partial Public Class FrmMain
     ''' </summary>
     Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String, Optional ByVal ErrInfo As String = "") As Boolean
         Dim bAns As Boolean = False
-        Dim objReader As StreamWriter
         Try
-            objReader = New StreamWriter(FullPath)
-            objReader.Write(strData)
-            objReader.Close()
+            Using objReader As New StreamWriter(FullPath)
+                objReader.Write(strData)
+            End Using
             bAns = True
         Catch Ex As Exception
             ErrInfo = Ex.Message

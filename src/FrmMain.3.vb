@@ -285,28 +285,29 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
     Public Sub CheckForUpdates()
         Dim FeedBackContent As String
 
-        Dim newversion As Long
-        Dim myver As Long
+        Dim newversion As Version
+        Dim myver As Version
 
-        ' When the download fails this stays "0", so newversion parses to 0 and the up-to-date
-        ' message is shown.
+        ' A failed download ends the check with no answer, as nothing was checked.
         FeedBackContent = "0"
 
         Try
 
             Dim address As String = "https://sourceforge.net/projects/activityindicat/files/Ver/version.txt"
 
-            Dim client As New WebClient()
+            Using client As New WebClient(), reader As New StreamReader(client.OpenRead(address))
 
-            Dim reader As New StreamReader(client.OpenRead(address))
+                FeedBackContent = reader.ReadToEnd()
+            End Using
 
-            FeedBackContent = reader.ReadToEnd()
-
-        Catch : End Try
+        Catch
+            Exit Sub
+        End Try
 
         Try
-            myver = Convert.ToInt64(Application.ProductVersion.Replace(".", ""))
-            newversion = Convert.ToInt64(FeedBackContent.Replace(".", ""))
+            ' Compared part by part, so 5.9 comes before 5.17.
+            myver = New Version(Application.ProductVersion)
+            newversion = New Version(FeedBackContent)
 
         Catch ex As Exception
             If ex.Message <> vbNullString Then
@@ -450,6 +451,7 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
             ' deletes by the same name.
             .SetValue(ApplicationName, ApplicationPath)
         End With
+        Key.Close()
     End Sub
 
     Public Sub RemoveValue(ByVal ApplicationName As String)
@@ -461,6 +463,7 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
             ' The False argument means a missing value raises no error.
             .DeleteValue(ApplicationName, False)
         End With
+        Key.Close()
     End Sub
 
     Private Sub mnuLink1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles mnuLink1.LinkClicked

@@ -6,14 +6,16 @@ Public Class RuleTests
     Const Created = WatcherChangeTypes.Created
 
     <Fact>
-    Sub Filters_OmitAndIncludeTestTheSumOfTheIndexOfEachPattern()
-        ' The line is "Create: /d/a.txt": "a.txt" is found at 11, "create" at 0, a missing
-        ' pattern adds -1. Omitted when the sum is above 0, left out when the include sum is below 0.
+    Sub Filters_OmitAndIncludeTestTheIndexOfEachPattern()
+        ' The line is "Create: /d/a.txt": "/d" is found at 8, "a.txt" at 11, "create" at 0 (which
+        ' a list does not count). Omitted when a pattern is found, left out when none of the
+        ' include patterns is; however many patterns are missing.
         Dim cases = {("a.txt", "", False), ("b.txt", "", True), ("create", "", True),
                      ("b.txt;a.txt", "", False), ("create;b.txt", "", True), (";a.txt", "", True),
+                     ("q;q;q;q;q;q;q;q;/d", "", False),
                      ("", "a.txt", True), ("", "b.txt", False), ("", "create", True),
                      ("", "b.txt;a.txt", True), ("", "b.txt;c.txt", False), ("", "b.txt;create", False),
-                     ("a.txt", "a.txt", False)}
+                     ("", "q;q;q;q;q;q;q;q;q;/d", True), ("a.txt", "a.txt", False)}
         Ui.On(Sub()
                   Start("filters", "CheckEnableLog", "True")
                   Dim m = F.FrmMain
@@ -62,19 +64,25 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Sub LineLimit_ClearsTheLogAndSavesItFirstOnlyWithAutosave()
+    Sub LineLimit_WhenCheckedClearsTheLogAndSavesItFirstOnlyWithAutosave()
         Ui.On(Sub()
-                  For Each autosave In {False, True}
+                  For Each c In {(False, False), (True, False), (True, True)}
+                      Dim limit = c.Item1, autosave = c.Item2
                       Dim name = "limit" & autosave.ToString()
                       Dim saved = Path.Combine(Application.StartupPath, "logs", name & ".log")
                       If File.Exists(saved) Then File.Delete(saved)
-                      Start("limit", "CheckEnableLog", "True", "LogLimit", "True", "TransactionsLimit", "3", "AutoSave", autosave.ToString(), "Textsave", name)
+                      Start("limit", "CheckEnableLog", "True", "LogLimit", limit.ToString(), "TransactionsLimit", "3", "AutoSave", autosave.ToString(), "Textsave", name)
                       For i = 1 To 2
                           Ev(Created, i & ".txt")
                           LogLines(i)
                       Next
                       Assert.Equal(2D, LinesLogged)
                       Ev(Created, "3.txt")
+                      If Not limit Then
+                          Assert.Equal(3D, LinesLogged)
+                          Assert.Equal(3, LogLines(3).Length)
+                          Continue For
+                      End If
                       Assert.Equal(0D, LinesLogged)
                       Assert.Equal(autosave, File.Exists(saved))
                       If autosave Then Assert.Contains("Create: /d/2.txt", Lines(File.ReadAllText(saved)))
