@@ -243,8 +243,8 @@ Partial Public Class FrmMain
     Private Delegate Sub AppendTextBoxDelegate(ByVal TB As RichTextBox, ByVal txt As String)
 
     Private Sub AppendTextBox(ByVal TB As RichTextBox, ByVal txt As String)
-        ' The Task.Run callers reach here from pool threads. Invoke re-enters this method on the
-        ' UI thread with the same arguments, which then takes the Else branch.
+        ' InsertInTimer reaches here from a pool thread (Task.Run). Invoke re-enters this method
+        ' on the UI thread with the same arguments, which then takes the Else branch.
         If TB.InvokeRequired Then
             TB.Invoke(New AppendTextBoxDelegate(AddressOf AppendTextBox), New Object() {TB, txt})
             ' GUI update only allowed from GUI thread

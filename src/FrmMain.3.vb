@@ -288,7 +288,6 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
         Dim newversion As Version
         Dim myver As Version
 
-        ' A failed download ends the check with no answer, as nothing was checked.
         FeedBackContent = "0"
 
         Try
@@ -301,6 +300,7 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
             End Using
 
         Catch
+            ' A failed download ends the check with no answer, as nothing was checked.
             Exit Sub
         End Try
 
