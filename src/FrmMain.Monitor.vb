@@ -424,8 +424,8 @@ Partial Public Class FrmMain
                     InsertInLog(s)
                     LinesLogged += 1
                     Try
-                        ' 7 is SB_BOTTOM, which scrolls the log view to its end.
-                        SendMessage(logRTextBox.Handle, WM_VSCROLL, 7, 0)
+                        ' Scrolls the log view to its end.
+                        SendMessage(logRTextBox.Handle, WM_VSCROLL, SB_BOTTOM, 0)
                     Catch ex As Exception
                     End Try
                 End If
@@ -516,14 +516,14 @@ Partial Public Class FrmMain
                 Dim x
                 ' GetKeyState returns exactly 1 only when the lock is toggled on and the key is
                 ' not held down. In that case the tick toggles the light back off.
-                x = GetKeyState(20)
+                x = GetKeyState(VK_CAPS_LOCK)
                 If x = 1 Then
                     keybd_event(VK_CAPS_LOCK, 20, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYDOWN, 0)
                     keybd_event(VK_CAPS_LOCK, 20, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYUP, 0)
                 End If
             ElseIf WhichKey = "num" Then
                 Dim x
-                x = GetKeyState(144)
+                x = GetKeyState(VK_NUM_LOCK)
                 If x = 1 Then
                     keybd_event(VK_NUM_LOCK, 20, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYDOWN, 0)
                     keybd_event(VK_NUM_LOCK, 20, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYUP, 0)
@@ -625,17 +625,16 @@ Partial Public Class FrmMain
         ' The drive list is rebuilt on every tick.
         Call GetDrives()
 
-        ' Only the two locks not used as the indicator are sampled. 20, 144 and 145 are the Caps,
-        ' Num and Scroll Lock virtual-key codes.
+        ' Only the two locks not used as the indicator are sampled.
         If WhichKey = "caps" Then
-            NumLockI = GetKeyState(144)
-            ScrollI = GetKeyState(145)
+            NumLockI = GetKeyState(VK_NUM_LOCK)
+            ScrollI = GetKeyState(VK_SCRL_LOCK)
         ElseIf WhichKey = "scroll" Then
-            CapsLockI = GetKeyState(20)
-            NumLockI = GetKeyState(144)
+            CapsLockI = GetKeyState(VK_CAPS_LOCK)
+            NumLockI = GetKeyState(VK_NUM_LOCK)
         ElseIf WhichKey = "num" Then
-            CapsLockI = GetKeyState(20)
-            ScrollI = GetKeyState(145)
+            CapsLockI = GetKeyState(VK_CAPS_LOCK)
+            ScrollI = GetKeyState(VK_SCRL_LOCK)
         Else
             Call JustGetKeys()
         End If

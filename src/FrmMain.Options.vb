@@ -15,19 +15,17 @@ Partial Public Class FrmMain
         NumLockII = GetKeyState(Keys.NumLock)
         ScrollII = GetKeyState(Keys.Scroll)
         If CapsLockI <> CapsLockII Then
-            ' 0x14, 0x90 and 0x91 are the Windows virtual-key codes for Caps Lock, Num Lock and
-            ' Scroll Lock. Flag 1 sends an extended key press and flag 3 the matching release, and
-            ' that pair toggles the lock once.
-            keybd_event(&H14, &H14, 1, 0)
-            keybd_event(&H14, &H14, &H3, 0)
+            ' An extended key press and its release toggle the lock once.
+            keybd_event(VK_CAPS_LOCK, &H14, KEYEVENTF_EXTENDEDKEY, 0)
+            keybd_event(VK_CAPS_LOCK, &H14, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYUP, 0)
         End If
         If NumLockI <> NumLockII Then
-            keybd_event(&H90, &H14, 1, 0)
-            keybd_event(&H90, &H14, &H3, 0)
+            keybd_event(VK_NUM_LOCK, &H14, KEYEVENTF_EXTENDEDKEY, 0)
+            keybd_event(VK_NUM_LOCK, &H14, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYUP, 0)
         End If
         If ScrollI <> ScrollII Then
-            keybd_event(&H91, &H14, 1, 0)
-            keybd_event(&H91, &H14, &H3, 0)
+            keybd_event(VK_SCRL_LOCK, &H14, KEYEVENTF_EXTENDEDKEY, 0)
+            keybd_event(VK_SCRL_LOCK, &H14, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYUP, 0)
         End If
     End Sub
 
@@ -503,8 +501,8 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
         Else
             ' Held lines must be appended before HoldRTextBox is cleared, or they are lost.
             logRTextBox.Text = logRTextBox.Text & HoldRTextBox.Text
-            ' wParam 7 is SB_BOTTOM, so the log scrolls to its last line after the merge.
-            SendMessage(logRTextBox.Handle, WM_VSCROLL, 7, 0)
+            ' The log scrolls to its last line after the merge.
+            SendMessage(logRTextBox.Handle, WM_VSCROLL, SB_BOTTOM, 0)
             HoldRTextBox.Text = ""
             Timer3.Enabled = False
             StatLblSave.Text = ""

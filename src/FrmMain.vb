@@ -134,7 +134,7 @@ Partial Public Class FrmMain
     ''' with "And 1". The high-order bit is set only while the key is held down, which makes a
     ''' signed test come out negative.
     ''' </summary>
-    Public Declare Function GetKeyState Lib "user32" (ByVal ByValnVirtKey As Integer) As Integer
+    Public Declare Function GetKeyState Lib "user32" (ByVal nVirtKey As Integer) As Integer
     ''' <summary>
     ''' The ANSI entry point expects a root path such as "C:\". Per Win32, 0 means unknown, 1 means
     ''' no such root, 2 removable, 3 fixed, 4 remote, 5 CD-ROM and 6 RAM disk.
