@@ -375,9 +375,8 @@ Partial Public Class FrmMain
         If LCase(TextOmit.Text).IndexOf(";") > 0 Then
             Dim tmp As Object
             tmp = Split(TextOmit.Text, ";")
-            Dim i, upper As Integer
-            upper = UBound(tmp)
-            For i = 0 To upper
+            Dim i As Integer
+            For i = 0 To UBound(tmp)
                 ' Each pattern found adds its IndexOf and a missing one adds 0, so the sum is above
                 ' 0 when any pattern is found. Example: patterns "tmp;log" on "Change: C:\tmp\x.log"
                 ' give 11 + 17 = 28, so the line is omitted. An empty pattern, such as after a
@@ -390,9 +389,8 @@ Partial Public Class FrmMain
         If LCase(TextInc.Text).IndexOf(";") > 0 Then
             Dim tmp As Object
             tmp = Split(TextInc.Text, ";")
-            Dim i, upper As Integer
-            upper = UBound(tmp)
-            For i = 0 To upper
+            Dim i As Integer
+            For i = 0 To UBound(tmp)
                 ' From -1, a found pattern brings the sum to 0 or more.
                 tempInc += Math.Max(0, LCase(s).IndexOf(LCase(tmp(i))))
             Next
@@ -513,25 +511,19 @@ Partial Public Class FrmMain
         If InteractKeyboard Then
 
             If WhichKey = "caps" Then
-                Dim x
                 ' GetKeyState returns exactly 1 only when the lock is toggled on and the key is
                 ' not held down. In that case the tick toggles the light back off.
-                x = GetKeyState(VK_CAPS_LOCK)
-                If x = 1 Then
+                If GetKeyState(VK_CAPS_LOCK) = 1 Then
                     keybd_event(VK_CAPS_LOCK, 20, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYDOWN, 0)
                     keybd_event(VK_CAPS_LOCK, 20, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYUP, 0)
                 End If
             ElseIf WhichKey = "num" Then
-                Dim x
-                x = GetKeyState(VK_NUM_LOCK)
-                If x = 1 Then
+                If GetKeyState(VK_NUM_LOCK) = 1 Then
                     keybd_event(VK_NUM_LOCK, 20, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYDOWN, 0)
                     keybd_event(VK_NUM_LOCK, 20, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYUP, 0)
                 End If
             Else
-                Dim x
-                x = GetKeyState(VK_SCRL_LOCK)
-                If x = 1 Then
+                If GetKeyState(VK_SCRL_LOCK) = 1 Then
 
                     keybd_event(VK_SCRL_LOCK, 20, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYDOWN, 0)
                     keybd_event(VK_SCRL_LOCK, 20, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYUP, 0)
@@ -554,11 +546,11 @@ Partial Public Class FrmMain
 
             Dim dItem As String
             For Each dItem In ListAllDrives()
-                Select Case GetDriveType(dItem.ToString)
+                Select Case GetDriveType(dItem)
                     Case DRIVE_REMOVABLE
-                        If CheckRemovable.Checked Then ComboBox1.Items.Add(dItem.ToString)
+                        If CheckRemovable.Checked Then ComboBox1.Items.Add(dItem)
                     Case DRIVE_FIXED
-                        ComboBox1.Items.Add(dItem.ToString)
+                        ComboBox1.Items.Add(dItem)
                     Case DRIVE_REMOTE
                     Case DRIVE_CDROM
                     Case DRIVE_RAMDISK

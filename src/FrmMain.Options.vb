@@ -48,9 +48,7 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
 
         Try
 
-            Dim proc As Integer
-
-            proc = Shell("Explorer.exe " & Application.StartupPath & "\logs\", AppWinStyle.NormalFocus)
+            Shell("Explorer.exe " & Application.StartupPath & "\logs\", AppWinStyle.NormalFocus)
         Catch ex As Exception
 
         End Try
@@ -290,9 +288,7 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
 
         Try
 
-            Dim address As String = "https://sourceforge.net/projects/activityindicat/files/Ver/version.txt"
-
-            Using client As New WebClient(), reader As New StreamReader(client.OpenRead(address))
+            Using client As New WebClient(), reader As New StreamReader(client.OpenRead("https://sourceforge.net/projects/activityindicat/files/Ver/version.txt"))
 
                 FeedBackContent = reader.ReadToEnd()
             End Using
@@ -317,15 +313,10 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
 
 
         If myver < newversion Then
-            Dim ask
-            ask = MsgBox("A newer version is available for download." & vbNewLine & "Do you want to navigate to download site?", vbYesNo)
-
-            If ask = vbYes Then
+            If MsgBox("A newer version is available for download." & vbNewLine & "Do you want to navigate to download site?", vbYesNo) = vbYes Then
                 Try
 
-                    Dim address2 As String = "https://sourceforge.net/projects/actindicat/"
-
-                    Start(address2)
+                    Start("https://sourceforge.net/projects/actindicat/")
                 Catch ex2 As Exception
 
 
@@ -644,11 +635,10 @@ ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
     End Sub
 
     Private Sub TmrBrowse_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrBrowse.Tick
-        Dim mypath As String = Application.StartupPath & "\logs\"
+        Dim logsFolder As String = Application.StartupPath & "\logs\"
         ' If the logs folder does not exist, both links keep their previous visibility.
-        If Directory.Exists(mypath) Then
-            Dim filesnum As Integer = Directory.GetFiles(mypath).Length
-            If filesnum > 0 Then
+        If Directory.Exists(logsFolder) Then
+            If Directory.GetFiles(logsFolder).Length > 0 Then
                 LinkLabel5.Visible = True
             Else
                 LinkLabel5.Visible = False

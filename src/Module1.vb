@@ -23,7 +23,7 @@ Module Module1
     Public EXElocation As String
 
     ''' <summary>
-    ''' Invokes the control either with or without parameters when required.
+    ''' Runs the action on the thread that owns the control.
     ''' </summary>
     ''' <param name="control"></param>
     ''' <param name="action"></param>
@@ -31,7 +31,7 @@ Module Module1
         ' InvokeRequired is true when called off the thread that owns the control; Invoke then
         ' blocks until the action finishes on that thread.
         If control.InvokeRequired Then
-            control.Invoke(New MethodInvoker(Sub() action.Invoke()), Nothing)
+            control.Invoke(action)
         Else
             ' Already on the owning thread, so the action runs at once, synchronously.
             action.Invoke
