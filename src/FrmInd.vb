@@ -83,10 +83,10 @@ Public Class FrmInd
             OnTopToolStripMenuItem.Checked = False
         End If
 
-        IconSize = (GetSetting("Activity Indicator", SettingsSet, "IconSize", 16))
-        Theme = (GetSetting("Activity Indicator", SettingsSet, "Theme", 0))
-        ShowDriveLetter = (GetSetting("Activity Indicator", SettingsSet, "ShowDriveLetter", True))
-        ShowDriveName = (GetSetting("Activity Indicator", SettingsSet, "ShowDriveName", True))
+        IconSize = GetSetting("Activity Indicator", SettingsSet, "IconSize", 16)
+        Theme = GetSetting("Activity Indicator", SettingsSet, "Theme", 0)
+        ShowDriveLetter = GetSetting("Activity Indicator", SettingsSet, "ShowDriveLetter", True)
+        ShowDriveName = GetSetting("Activity Indicator", SettingsSet, "ShowDriveName", True)
 
         ' Labels start visible in the designer, so only a False setting needs to act here.
         If ShowDriveLetter = False Then
