@@ -297,9 +297,10 @@ Partial Public Class FrmMain
             Case Else
                 name = Trim(TextSave.Text)
         End Select
-        Directory.CreateDirectory(Application.StartupPath & "\logs\")
-        If SaveTextToFile(logRTextBox.Text, Application.StartupPath & "\logs\" & name & ".log") Then
-            LastSavedLOG = Application.StartupPath & "\logs\" & name & ".log"
+        Dim logsFolder As String = Application.StartupPath & "\logs\"
+        Directory.CreateDirectory(logsFolder)
+        If SaveTextToFile(logRTextBox.Text, logsFolder & name & ".log") Then
+            LastSavedLOG = logsFolder & name & ".log"
             StatLblSave.Text = "log saved as " & name & ".log"
         Else
             StatLblSave.Text = "log not saved"
